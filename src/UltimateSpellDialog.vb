@@ -114,6 +114,11 @@ Partial Public Class UltimateSpellDialog
     End Sub
 
     Private Sub HighlightSpellError()
+        ' After completion, or with empty text, there is no word to highlight.
+        If wordColl Is Nothing OrElse wordIdx >= wordColl.Count Then
+            Return
+        End If
+
         ' txtSpellError has HideSelection off, so the selection stays visible after focus
         ' moves to a button.
         txtSpellError.Focus()
@@ -149,7 +154,8 @@ Partial Public Class UltimateSpellDialog
     End Sub
 
     Private Sub HandleSpellCheckComplete()
-        ' After completion all action buttons are disabled, so wordIdx is not used again.
+        ' After completion all action buttons are disabled, and HighlightSpellError skips the
+        ' past-the-end wordIdx, so wordIdx is not used again.
         lblSpellErrorType.Font = New Font(lblSpellErrorType.Font, FontStyle.Bold)
         lblSpellErrorType.ForeColor = ColorTranslator.FromHtml("#009900")
         lblSpellErrorType.Text = strSpellCheckComplete

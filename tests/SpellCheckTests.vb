@@ -1,5 +1,6 @@
 Imports System.Drawing
 Imports System.IO
+Imports System.Reflection
 Imports System.Windows.Forms
 Imports WinFormsVB
 Imports Xunit
@@ -46,6 +47,10 @@ Public Class SpellCheckTests
 
     Private Sub Click(ByVal name As String)
         Find(Of Button)(name).PerformClick()
+    End Sub
+
+    Private Sub ClickSpellErrorText()
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Find(Of TextBox)("txtSpellError"), {EventArgs.Empty})
     End Sub
 
     ''' <summary>The error label, then the word selected in the text and where it starts.</summary>
@@ -151,9 +156,11 @@ Public Class SpellCheckTests
         Dim label As Label = Find(Of Label)("lblSpellErrorType")
         Assert.Equal("Spell check complete.", label.Text)
         Assert.Equal(ColorTranslator.FromHtml("#009900"), label.ForeColor)
+        ClickSpellErrorText()
 
         Open("teh")
         Click("btnChange")
+        ClickSpellErrorText()
         Assert.Equal("Spell check complete. Click OK to apply changes.", Find(Of Label)("lblSpellErrorType").Text)
         For Each name As String In {"btnIgnore", "btnIgnoreAll", "btnAddToDictionary", "btnChange", "btnChangeAll"}
             Assert.False(Find(Of Button)(name).Enabled, name)
