@@ -175,7 +175,7 @@ Partial Public Class UltimateSpellDialog
         btnChangeAll.Enabled = False
     End Sub
 
-    Private Sub ProcessWord(ByVal word As String)
+    Private Function ProcessWord(ByVal word As String) As Boolean
         Dim arrSpellErrors As ArrayList = activeSpeller.SpellCheck(word)
         Dim isSpellError As Boolean = (arrSpellErrors.Count > 0)
         ' A word counts as repeated only if it equals the next match exactly, with
@@ -205,26 +205,27 @@ Partial Public Class UltimateSpellDialog
                     PopulateSpellErrorText(spellErr, isRepeatedWord)
                     PopulateSuggestions(spellErr, isRepeatedWord)
 
-                    Return
+                    Return True
                 End If
             End If
         End If
 
-        ResumeSpellCheck()
-    End Sub
+        Return False
+    End Function
 
     ''' <summary>
-    ''' Walks forward through words, recursing through ProcessWord, until a word needs the
-    ''' user's attention or the list ends. It then returns and waits for a button click.
+    ''' Walks forward through words, looping while ProcessWord passes them, until a word needs
+    ''' the user's attention or the list ends. It then returns and waits for a button click.
     ''' </summary>
     Public Sub ResumeSpellCheck()
-        wordIdx += 1
+        Do
+            wordIdx += 1
 
-        If wordIdx >= wordColl.Count Then
-            HandleSpellCheckComplete()
-        Else
-            ProcessWord(GetCurrentWord())
-        End If
+            If wordIdx >= wordColl.Count Then
+                HandleSpellCheckComplete()
+                Return
+            End If
+        Loop Until ProcessWord(GetCurrentWord())
     End Sub
 
     Private Sub InsertIntoArray(ByVal al As ArrayList, ByVal str As String)

@@ -70,6 +70,10 @@ Public Class SpellCheckTests
         Assert.Equal("Not in Dictionary: teh@15", Flagged())
         Assert.Equal({"the", "teeth"}, Suggestions())
         Assert.Equal("the", Find(Of TextBox)("txtChangeTo").Text)
+
+        ' Each correct word is passed over without waiting, however many come before an error.
+        Open(String.Join(" ", Enumerable.Repeat("the cat", 20000)) & " teh")
+        Assert.Equal("Not in Dictionary: teh@160000", Flagged())
     End Sub
 
     <Fact>
