@@ -246,13 +246,12 @@ Partial Public Class UltimateSpellDialog
     Private Sub btnAddToDictionary_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddToDictionary.Click
         Dim word As String = wordColl(wordIdx).Value
 
-        ' The word is appended to the file, and a new Speller is built from both dictionaries
-        ' so it knows the word.
+        ' The word is appended to the file and added to the active Speller, which keeps the
+        ' chosen options.
         AddWordToCustomDictionary(word, "..\..\UltimateSpellInclude\CustomDictionary\CustomEnglish.dic")
-        LoadDictionary("..\..\UltimateSpellInclude\Dictionary\en-US\en-US.dic")
-        LoadCustomDictionary("..\..\UltimateSpellInclude\CustomDictionary\CustomEnglish.dic")
+        activeSpeller.AddWord(word)
 
-        ' Also skipped for the rest of this session regardless of the reload.
+        ' Also skipped for the rest of this session regardless of the dictionary.
         InsertIntoArray(arrIgnoreAll, word)
         ResumeSpellCheck()
     End Sub

@@ -91,8 +91,10 @@ Public Class SpellCheckTests
 
     <Fact>
     Public Sub AddToDictionaryWritesCustomDictionaryAndIsKnownNextTime()
-        Open("zzqx cat")
+        Open("zzqx MixedCase")
+        Find(Of CheckBox)("cbIgnoreWordsInMixedCase").Checked = True
         Click("btnAddToDictionary")
+        Assert.Equal("Spell check complete.", Find(Of Label)("lblSpellErrorType").Text)
 
         Assert.Equal("zzqx" & Environment.NewLine, File.ReadAllText(Path.Combine(root, "UltimateSpellInclude", "CustomDictionary", "CustomEnglish.dic")))
         Open("zzqx cat")
