@@ -1,4 +1,3 @@
-Imports UltimateSpell
 Public Class Form1
 
     Private Sub btnSpellCheck_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSpellCheck.Click
