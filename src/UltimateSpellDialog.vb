@@ -318,7 +318,6 @@ Partial Public Class UltimateSpellDialog
         Dim leftClause As String
         Dim rightClause As String
 
-        Dim leftStr As String = textToSpellCheck.ToString()
         Dim leftText As String = ""
         Dim rightText As String
 
